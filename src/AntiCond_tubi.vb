@@ -1,0 +1,137 @@
+Public Class AntiCond_tubi
+
+    Private Sub AntiCond_tubi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        TextBox1.Text = Taria
+        TextBox2.Text = Umidita
+        TextBox3.Text = Tfluido
+    End Sub
+
+    Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
+        ' Should CSng fail on text that is not a number, temp_tmp stays at 0 and that 0 is what
+        ' gets checked.
+        On Error Resume Next
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox1.Text)
+        If ValidateData(temp_tmp, -10, 70, ErrorTempAmb) Then
+            ' Writing the parsed value back tidies the text, so "21.50" becomes "21.5".
+            TextBox1.Text = temp_tmp
+        Else
+            TextBox1.Text = ""
+        End If
+    End Sub
+
+    Protected Sub TextBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
+        On Error Resume Next
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox2.Text)
+        If ValidateData(temp_tmp, 0, 100, ErrorUmid) Then
+            TextBox2.Text = temp_tmp
+        Else
+            TextBox2.Text = ""
+        End If
+    End Sub
+
+    Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
+        On Error Resume Next
+        Taria = Tfluido
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox3.Text)
+        If ValidateData(temp_tmp, -200, 200, ErrorTempFl) Then
+            TextBox3.Text = temp_tmp
+        Else
+            TextBox3.Text = ""
+        End If
+    End Sub
+
+    Protected Sub TextBox4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.Leave
+        On Error Resume Next
+        Taria = Diametro
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox4.Text)
+        If ValidateData(temp_tmp, 0, 500, ErrorDiam) Then
+            TextBox4.Text = temp_tmp
+        Else
+            TextBox4.Text = ""
+        End If
+    End Sub
+
+    Private Sub Anti_Conv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        On Error Resume Next
+        Dim temp_tmp As Single
+        ' Val reads only the leading number and ignores the regional format, so "12 abc" gives 12
+        ' and text without a number gives 0.
+        temp_tmp = Val(ComboBox1.Text)
+        If ValidateData(temp_tmp, 0, 200, ErrorAddut) Then
+            ComboBox1.Text = temp_tmp
+        Else
+            ComboBox1.Text = ""
+        End If
+    End Sub
+
+    Protected Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' ComboBox1 is not required here, and an empty entry reaches Adduttanza as 0.
+        If TextBox1.Text = "" Or TextBox2.Text = "" Or TextBox3.Text = "" Or TextBox4.Text = "" Then
+            MessageBox.Show(ErrorMandParams, ErrorCaption, MessageBoxButtons.OK)
+        Else
+            Taria = CSng(TextBox1.Text)
+            Umidita = CSng(TextBox2.Text)
+            Tfluido = CSng(TextBox3.Text)
+            Diametro = CSng(TextBox4.Text)
+            Adduttanza = Val(ComboBox1.Text)
+
+            TextBox5.Text = TempRugiada(Umidita, Taria)
+
+            ' The dew point is shown with two decimals and culture grouping, so 12.3456 becomes
+            ' "12.35".
+            TextBox5.Text = String.Format("{0:N2}", (CSng(TextBox5.Text)))
+
+            CalcLambda(Taria, Tfluido)
+
+            Dim temp_tmp As Single
+            temp_tmp = SpanticonTubi(Diametro, Taria, Umidita, Tfluido, lambda, Adduttanza)
+
+            ' A result over 500 shows a message instead, and TextBox6 keeps whatever it showed
+            ' before.
+            If temp_tmp <= 500 Then
+                TextBox6.Text = CStr(temp_tmp)
+            Else
+                MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Positions are in hundredths of an inch. Captions sit at x=100 and values at x=450, one row
+    ''' every 20 units. Values are printed as the controls show them, not from the stored variables.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PrintHeader(e)
+        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, 100, 350)
+        e.Graphics.DrawString(Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
+        e.Graphics.DrawString(TextBox1.Text, ReportDataFont, Brushes.Black, 450, 390)
+        e.Graphics.DrawString(Label3.Text, ReportDataFont, Brushes.Black, 100, 410)
+        e.Graphics.DrawString(TextBox2.Text, ReportDataFont, Brushes.Black, 450, 410)
+        e.Graphics.DrawString(Label4.Text, ReportDataFont, Brushes.Black, 100, 430)
+        e.Graphics.DrawString(TextBox3.Text, ReportDataFont, Brushes.Black, 450, 430)
+        e.Graphics.DrawString(Label5.Text, ReportDataFont, Brushes.Black, 100, 450)
+        e.Graphics.DrawString(TextBox4.Text, ReportDataFont, Brushes.Black, 450, 450)
+        e.Graphics.DrawString(Label6.Text, ReportDataFont, Brushes.Black, 100, 470)
+        e.Graphics.DrawString(ComboBox1.Text, ReportDataFont, Brushes.Black, 450, 470)
+        e.Graphics.DrawString(Label9.Text, ReportDataFont, Brushes.Black, 100, 500)
+        e.Graphics.DrawString(Label7.Text, ReportDataFont, Brushes.Black, 100, 520)
+        e.Graphics.DrawString(TextBox5.Text, ReportDataFont, Brushes.Black, 450, 520)
+        e.Graphics.DrawString(Label8.Text, ReportDataFont, Brushes.Black, 100, 540)
+        e.Graphics.DrawString(TextBox6.Text, ReportDataFont, Brushes.Black, 450, 540)
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        PrintDialog1.Document = PrintDocument1
+        Dim result As DialogResult
+
+        result = PrintDialog1.ShowDialog()
+        If result = Windows.Forms.DialogResult.OK Then
+            ' This prints a single page, because HasMorePages is never set.
+            PrintDocument1.Print()
+        End If
+    End Sub
+End Class

@@ -1,0 +1,189 @@
+Public Class PerdPot_sup
+
+    Private Sub PerdPot_tubi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' The area defaults to 1, so the total equals the per-unit loss until another area is
+        ' entered.
+        TextBox2.Text = 1
+        TextBox1.Text = Taria
+        TextBox3.Text = Tfluido
+
+    End Sub
+
+    '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Protected Sub TextBox1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
+
+        ' A failed conversion skips to the next statement, leaving tariaup at its default 0, and
+        ' that 0 is what gets validated. The other handlers behave the same way.
+        On Error Resume Next
+
+
+        Dim tariaup As Single = CType(TextBox1.Text, Single)
+        If ValidateData(tariaup, -10, 70, ErrorTempAmb) Then
+            TextBox1.Text = tariaup
+        Else
+            TextBox1.Text = ""
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Protected Sub TextBox3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
+
+        On Error Resume Next
+
+
+        Dim tfluid As Single = CType(TextBox3.Text, Single)
+        If ValidateData(tfluid, -200, 200, ErrorTempFl) Then
+            TextBox3.Text = tfluid
+        Else
+            TextBox3.Text = ""
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Protected Sub TextBox6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.Leave
+
+        On Error Resume Next
+
+
+        Dim diamtub As Single = CType(TextBox6.Text, Single)
+        If ValidateData(diamtub, 0, 500, ErrorDiam) Then
+            TextBox6.Text = diamtub
+        Else
+            TextBox6.Text = ""
+        End If
+
+    End Sub
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+
+        On Error Resume Next
+
+
+        ' Val reads only the leading number of the item text and accepts only a period as the
+        ' decimal point. Text with no leading number yields 0.
+        Dim adut As Single = CType(Val(ComboBox1.Text), Single)
+        If ValidateData(adut, 0, 200, ErrorAddut) Then
+            ComboBox1.Text = adut
+        Else
+            ComboBox1.Text = ""
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        On Error Resume Next
+
+
+        Dim adutInt As Single = CType(Val(ComboBox2.Text), Single)
+        If ValidateData(adutInt, 0, 1001, ErrorAddutInt) Then
+            ComboBox2.Text = adutInt
+        Else
+            ComboBox2.Text = ""
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Private Sub TextBox2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
+
+        On Error Resume Next
+
+
+        If TextBox2.Text <> "" Then
+            Dim nl As Single = CType(TextBox2.Text, Single)
+            ' The accepted range is 0 up to, but not including, 500. Unlike the other fields, a
+            ' rejected area stays in the box after the message.
+            If nl >= 0 And nl < 500 Then
+                TextBox2.Text = nl
+            Else
+                MessageBox.Show(ErrorArea, ErrorCaption, MessageBoxButtons.OK)
+            End If
+        Else
+            ' An empty area is reset to 1, which is why the mandatory check below leaves this box
+            ' out.
+            TextBox2.Text = 1
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Gestione bottone dispersioni piane</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Protected Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        If TextBox1.Text = "" Or TextBox3.Text = "" Or ComboBox1.Text = "" Or ComboBox2.Text = "" Or TextBox6.Text = "" Then
+            MessageBox.Show(ErrorMandParams, ErrorCaption, MessageBoxButtons.OK)
+        Else
+            ' Load copies Taria and Tfluido back into the boxes, so the values stored here are
+            ' what the next load shows.
+            Taria = CType(TextBox1.Text, Single)
+            Tfluido = CType(TextBox3.Text, Single)
+            Adduttanza = CType(Val(ComboBox1.Text), Single)
+            AdduttanzaInt = CType(Val(ComboBox2.Text), Single)
+            ' This runs with the same temperatures before lambda is read below.
+            CalcLambda(Taria, Tfluido)
+
+            Dim diamtub As Single = CType(TextBox6.Text, Single)
+            TextBox5.Text = DispPiano(AdduttanzaInt, lambda, Adduttanza, diamtub, Taria, Tfluido)
+
+            ' The total is computed before TextBox5 is rounded, so it uses the unrounded per-unit
+            ' value. For example, 12.345 × 2 gives 24.69, not 24.70.
+            TextBox7.Text = CType(TextBox2.Text, Single) * CType(TextBox5.Text, Single)
+            TextBox7.Text = String.Format("{0:N2}", CType(TextBox7.Text, Single))
+            TextBox5.Text = String.Format("{0:N2}", CType(TextBox5.Text, Single))
+
+        End If
+
+    End Sub
+
+    '''<summary>[Sub] Genera stampa delle dispersioni piane</summary>
+    '''<remarks>Subroutine = metodo di generalizzazione</remarks>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+
+        ' Captions are drawn at x=100 and values at x=450, one row per 20 units. The results block
+        ' starts after a 30-unit gap.
+        PrintHeader(e)
+        e.Graphics.DrawString(Text, ReportLabelFont, Brushes.Black, 100, 350)
+        e.Graphics.DrawString(Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
+        e.Graphics.DrawString(TextBox1.Text, ReportDataFont, Brushes.Black, 450, 390)
+        e.Graphics.DrawString(Label4.Text, ReportDataFont, Brushes.Black, 100, 410)
+        e.Graphics.DrawString(TextBox3.Text, ReportDataFont, Brushes.Black, 450, 410)
+        e.Graphics.DrawString(Label5.Text, ReportDataFont, Brushes.Black, 100, 430)
+        e.Graphics.DrawString(TextBox6.Text, ReportDataFont, Brushes.Black, 450, 430)
+        e.Graphics.DrawString(Label6.Text, ReportDataFont, Brushes.Black, 100, 450)
+        e.Graphics.DrawString(ComboBox1.Text, ReportDataFont, Brushes.Black, 450, 450)
+        e.Graphics.DrawString(Label8.Text, ReportDataFont, Brushes.Black, 100, 470)
+        e.Graphics.DrawString(ComboBox2.Text, ReportDataFont, Brushes.Black, 450, 470)
+        e.Graphics.DrawString(Label3.Text, ReportDataFont, Brushes.Black, 100, 490)
+        e.Graphics.DrawString(TextBox2.Text, ReportDataFont, Brushes.Black, 450, 490)
+        e.Graphics.DrawString(Label9.Text, ReportDataFont, Brushes.Black, 100, 520)
+        e.Graphics.DrawString(Label7.Text, ReportDataFont, Brushes.Black, 100, 540)
+        e.Graphics.DrawString(TextBox5.Text, ReportDataFont, Brushes.Black, 450, 540)
+        e.Graphics.DrawString(Label10.Text, ReportDataFont, Brushes.Black, 100, 560)
+        e.Graphics.DrawString(TextBox7.Text, ReportDataFont, Brushes.Black, 450, 560)
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        Dim result As DialogResult
+        ' The document is attached before the dialog opens, so the chosen printer settings apply
+        ' to it.
+        PrintDialog1.Document = PrintDocument1
+        result = PrintDialog1.ShowDialog()
+
+        If result = Windows.Forms.DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+
+    End Sub
+
+End Class

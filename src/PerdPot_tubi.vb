@@ -1,0 +1,170 @@
+Public Class PerdPot_tubi
+
+    Private Sub PerdPot_tubi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+
+        ' A default length of 1 makes the total equal the loss per metre.
+        TextBox2.Text = 1
+        TextBox1.Text = Taria
+        TextBox3.Text = Tfluido
+
+
+    End Sub
+
+    Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
+        ' With On Error Resume Next, non-numeric text makes the assignment fail, so localtemp
+        ' keeps 0 and 0 is what gets validated.
+        On Error Resume Next
+        Dim localtemp As Single
+        localtemp = TextBox1.Text
+        If ValidateData(localtemp, -10, 70, ErrorTempAmb) Then
+            TextBox1.Text = localtemp
+        Else
+            TextBox1.Text = ""
+        End If
+
+    End Sub
+
+    Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
+        On Error Resume Next
+        Taria = Tfluido
+        Dim tempfl As Single
+        tempfl = TextBox3.Text
+        If ValidateData(tempfl, -200, 200, ErrorTempFl) Then
+            TextBox3.Text = tempfl
+        Else
+            TextBox3.Text = ""
+        End If
+
+    End Sub
+
+    Protected Sub TextBox4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.Leave
+        On Error Resume Next
+        Dim localdiam As Single
+        localdiam = TextBox4.Text
+        If ValidateData(localdiam, 0, 500, ErrorDiam) Then
+            TextBox4.Text = localdiam
+        Else
+            TextBox4.Text = ""
+        End If
+
+    End Sub
+
+    Private Sub TextBox6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.Leave
+
+        On Error Resume Next
+        Dim locale As Single
+        locale = TextBox6.Text
+        If ValidateData(locale, 0, 150, ErrorInputSpess) Then
+            Dim spess As Single = locale
+            TextBox6.Text = spess
+        Else
+            TextBox6.Text = ""
+        End If
+
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        On Error Resume Next
+        Dim localaddu As Single
+        ' Val reads only the leading number, so any text after it is ignored, and text with no
+        ' leading number gives 0.
+        localaddu = Val(ComboBox1.Text)
+        If ValidateData(localaddu, 0, 200, ErrorAddut) Then
+            Adduttanza = localaddu
+            ComboBox1.Text = Adduttanza
+        Else
+            ComboBox1.Text = ""
+        End If
+    End Sub
+
+    Private Sub TextBox2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
+
+        On Error Resume Next
+
+        If TextBox2.Text <> "" Then
+
+            Dim locale As Single
+            locale = TextBox2.Text
+            ' The length must be at least 0 and less than 500. A value out of range stays in the
+            ' box and only a message is shown.
+            If locale >= 0 And locale < 500 Then
+                TextBox2.Text = locale
+            Else
+                MessageBox.Show(ErrorLen, ErrorCaption, MessageBoxButtons.OK)
+            End If
+        Else
+            TextBox2.Text = 1
+        End If
+
+    End Sub
+
+    Protected Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        ' The length box is not checked here because Load fills it with 1 and its Leave handler
+        ' puts 1 back when it is emptied.
+        If TextBox1.Text = "" Or TextBox3.Text = "" Or TextBox4.Text = "" Or ComboBox1.Text = "" Or TextBox6.Text = "" Then
+            MessageBox.Show(ErrorMandParams, ErrorCaption, MessageBoxButtons.OK)
+            Exit Sub
+        End If
+
+        Taria = TextBox1.Text
+        Tfluido = TextBox3.Text
+        Diametro = TextBox4.Text
+        Adduttanza = Val(ComboBox1.Text)
+        Dim spess As Single = TextBox6.Text
+
+        ' CalcLambda gets the temperatures just read from the boxes, and it runs before DispTubi
+        ' is passed lambda.
+        CalcLambda(Taria, Tfluido)
+
+        ' Calcolo della dispersione
+
+        TextBox5.Text = DispTubi(999, lambda, Adduttanza, Diametro, spess, Taria, Tfluido)
+
+        ' The total is length times the unrounded loss per metre, so rounding happens only for
+        ' display. For example, 2.5 m × 12.345 gives 30.8625, shown as "30.86".
+        TextBox7.Text = CSng(TextBox2.Text) * CSng(TextBox5.Text)
+
+        TextBox7.Text = String.Format("{0:N2}", CSng(TextBox7.Text))
+        TextBox5.Text = String.Format("{0:N2}", CSng(TextBox5.Text))
+
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+
+        PrintHeader(e)
+
+        ' Labels are drawn at x=100 and their values at x=450, with rows 20 units apart.
+        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, 100, 350)
+        e.Graphics.DrawString(Me.Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
+        e.Graphics.DrawString(TextBox1.Text, ReportDataFont, Brushes.Black, 450, 390)
+        e.Graphics.DrawString(Me.Label4.Text, ReportDataFont, Brushes.Black, 100, 410)
+        e.Graphics.DrawString(Me.TextBox3.Text, ReportDataFont, Brushes.Black, 450, 410)
+        e.Graphics.DrawString(Me.Label5.Text, ReportDataFont, Brushes.Black, 100, 430)
+        e.Graphics.DrawString(Me.TextBox4.Text, ReportDataFont, Brushes.Black, 450, 430)
+        e.Graphics.DrawString(Me.Label8.Text, ReportDataFont, Brushes.Black, 100, 450)
+        e.Graphics.DrawString(Me.TextBox6.Text, ReportDataFont, Brushes.Black, 450, 450)
+        e.Graphics.DrawString(Me.Label6.Text, ReportDataFont, Brushes.Black, 100, 470)
+        e.Graphics.DrawString(Me.ComboBox1.Text, ReportDataFont, Brushes.Black, 450, 470)
+        e.Graphics.DrawString(Me.Label3.Text, ReportDataFont, Brushes.Black, 100, 490)
+        e.Graphics.DrawString(Me.TextBox2.Text, ReportDataFont, Brushes.Black, 450, 490)
+        e.Graphics.DrawString(Me.Label9.Text, ReportDataFont, Brushes.Black, 100, 520)
+        e.Graphics.DrawString(Me.Label7.Text, ReportDataFont, Brushes.Black, 100, 540)
+        e.Graphics.DrawString(Me.TextBox5.Text, ReportDataFont, Brushes.Black, 450, 540)
+        e.Graphics.DrawString(Me.Label10.Text, ReportDataFont, Brushes.Black, 100, 560)
+        e.Graphics.DrawString(Me.TextBox7.Text, ReportDataFont, Brushes.Black, 450, 560)
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        ' stampa
+        PrintDialog1.Document = PrintDocument1
+        ' The report is printed only on OK, so Cancel prints nothing.
+        Dim answer As DialogResult = PrintDialog1.ShowDialog()
+        If answer = Windows.Forms.DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+
+    End Sub
+End Class
