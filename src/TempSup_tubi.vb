@@ -54,7 +54,7 @@ Public Class TempSup_tubi
         ' 7.
         Dim tmp As Single = Val(ComboBox1.Text)
 
-        If ValidateData(tmp, MinAddutt, MaxAddutt, ErrorAddut) Then
+        If ValidateData(tmp, MinAddut, MaxAddut, ErrorAddut) Then
             ComboBox1.Text = tmp
         Else
             ComboBox1.Text = ""

@@ -1,0 +1,116 @@
+Public Class AntiCond_sup
+
+    Private Sub AntiCond_sup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        TextBox1.Text = Taria
+        TextBox2.Text = Umidita
+        TextBox3.Text = Tfluido
+    End Sub
+
+    Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
+        On Error Resume Next
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox1.Text)
+        If ValidateData(temp_tmp, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
+            TextBox1.Text = temp_tmp
+        Else
+            TextBox1.Text = ""
+        End If
+    End Sub
+
+    Protected Sub TextBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Leave
+        On Error Resume Next
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox2.Text)
+        If ValidateData(temp_tmp, MinUmid, MaxUmid, ErrorUmid) Then
+            TextBox2.Text = temp_tmp
+        Else
+            TextBox2.Text = ""
+        End If
+    End Sub
+
+    Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
+        On Error Resume Next
+        Dim temp_tmp As Single
+        temp_tmp = CSng(TextBox3.Text)
+        If ValidateData(temp_tmp, MinTempFl, MaxTempFl, ErrorTempFl) Then
+            TextBox3.Text = temp_tmp
+        Else
+            TextBox3.Text = ""
+        End If
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        On Error Resume Next
+        Dim temp_tmp As Single = Val(ComboBox1.Text)
+        If ValidateData(temp_tmp, MinAddut, MaxAddut, ErrorAddut) Then
+            ComboBox1.Text = temp_tmp
+        Else
+            ComboBox1.Text = ""
+        End If
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+        On Error Resume Next
+        Dim temp_tmp As Single = Val(ComboBox2.Text)
+        If ValidateData(temp_tmp, MinAddutInt, MaxAddutInt, ErrorAddutInt) Then
+            ComboBox2.Text = temp_tmp
+        Else
+            ComboBox2.Text = ""
+        End If
+    End Sub
+
+    Protected Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If TextBox1.Text = "" Or TextBox2.Text = "" Or TextBox3.Text = "" Or ComboBox1.Text = "" Or ComboBox2.Text = "" Then
+            MessageBox.Show(ErrorMandParams, ErrorCaption, MessageBoxButtons.OK)
+        Else
+            Taria = CSng(TextBox1.Text)
+            Umidita = CSng(TextBox2.Text)
+            Tfluido = CSng(TextBox3.Text)
+            Adduttanza = Val(ComboBox1.Text)
+            AdduttanzaInt = Val(ComboBox2.Text)
+
+            Dim rugiada As Single = TempRugiada(Umidita, Taria)
+            TextBox5.Text = String.Format("{0:N2}", rugiada)
+
+            CalcLambda(Taria, Tfluido)
+
+            ' A fluid not below the dew point needs no insulation: the target becomes the fluid
+            ' temperature itself, which gives 0.
+            Dim temp_tmp As Single
+            temp_tmp = SpTempSup(AdduttanzaInt, Adduttanza, lambda, Tfluido, Taria, Math.Min(rugiada, Tfluido))
+
+            If temp_tmp <= 500 Then
+                TextBox6.Text = CStr(temp_tmp)
+            Else
+                MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
+            End If
+        End If
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PrintHeader(e)
+        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, 100, 350)
+        e.Graphics.DrawString(Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
+        e.Graphics.DrawString(TextBox1.Text, ReportDataFont, Brushes.Black, 450, 390)
+        e.Graphics.DrawString(Label3.Text, ReportDataFont, Brushes.Black, 100, 410)
+        e.Graphics.DrawString(TextBox2.Text, ReportDataFont, Brushes.Black, 450, 410)
+        e.Graphics.DrawString(Label4.Text, ReportDataFont, Brushes.Black, 100, 430)
+        e.Graphics.DrawString(TextBox3.Text, ReportDataFont, Brushes.Black, 450, 430)
+        e.Graphics.DrawString(Label6.Text, ReportDataFont, Brushes.Black, 100, 450)
+        e.Graphics.DrawString(ComboBox1.Text, ReportDataFont, Brushes.Black, 450, 450)
+        e.Graphics.DrawString(Label5.Text, ReportDataFont, Brushes.Black, 100, 470)
+        e.Graphics.DrawString(ComboBox2.Text, ReportDataFont, Brushes.Black, 450, 470)
+        e.Graphics.DrawString(Label9.Text, ReportDataFont, Brushes.Black, 100, 500)
+        e.Graphics.DrawString(Label7.Text, ReportDataFont, Brushes.Black, 100, 520)
+        e.Graphics.DrawString(TextBox5.Text, ReportDataFont, Brushes.Black, 450, 520)
+        e.Graphics.DrawString(Label8.Text, ReportDataFont, Brushes.Black, 100, 540)
+        e.Graphics.DrawString(TextBox6.Text, ReportDataFont, Brushes.Black, 450, 540)
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        PrintDialog1.Document = PrintDocument1
+        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+    End Sub
+End Class
