@@ -77,7 +77,7 @@ Public Class AntiCond_sup
             ' A fluid not below the dew point needs no insulation: the target becomes the fluid
             ' temperature itself, which gives 0.
             Dim temp_tmp As Single
-            temp_tmp = SpTempSup(AdduttanzaInt, Adduttanza, lambda, Tfluido, Taria, Math.Min(rugiada, Tfluido))
+            temp_tmp = SpTempSup(AdduttanzaInt, Adduttanza, lambda, Tfluido, Taria, Math.Max(rugiada, Tfluido))
 
             If temp_tmp <= 500 Then
                 TextBox6.Text = CStr(temp_tmp)

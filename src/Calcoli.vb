@@ -66,7 +66,7 @@ Module Calcoli
     ''' below it.
     ''' </summary>
     Public Function SpanticonTubi(ByVal D As Single, ByVal Ta As Single, ByVal UR As Single, ByVal Tf As Single, ByVal lam As Single, ByVal he As Single) As Single
-        Return SpTempSupTubi(D, Ta, Math.Min(TempRugiada(UR, Ta), Tf), Tf, lam, he)
+        Return SpTempSupTubi(D, Ta, Math.Max(TempRugiada(UR, Ta), Tf), Tf, lam, he)
     End Function
 
     ''' <summary>

@@ -77,7 +77,7 @@ Public Class PerdPot_sup
 
     '''<summary>[Sub] Validazione dati inseriti nelle textbox</summary>
     '''<remarks>Subroutine = metodo di generalizzazione</remarks>
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
         On Error Resume Next
 
