@@ -59,13 +59,15 @@ Public Class CalcoliTests
 
     <Fact>
     Public Sub LambdaFollowsTheSelectedProductAtTheMeanTemperature()
-        Products.InitProducts()
-        For Each i In {0, 2}
-            Products.currCondTerm1 = Products.productList(i).condTerm1
-            Products.currCondTerm2 = Products.productList(i).condTerm2
-            CalcLambda(20, 60)
-            Assert.Equal(Products.productList(i).condTerm1 + Products.productList(i).condTerm2 * 40, lambda, 6)
-        Next
+        Ui.Run(Sub()
+                   Dim main = Ui.OpenForm(Of Form1)()
+                   Ui.Messages(Sub() main.Prodotto3ToolStripMenuItem.PerformClick())
+                   CalcLambda(20, 60)
+                   Assert.Equal(0.0361 + 0.000094615 * 40, lambda, 6)
+                   Ui.Messages(Sub() main.Prodotto1ToolStripMenuItem.PerformClick())
+                   CalcLambda(20, 60)
+                   Assert.Equal(0.0359 + 0.000049615 * 40, lambda, 6)
+               End Sub)
     End Sub
 
     <Fact>
