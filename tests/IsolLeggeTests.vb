@@ -1,5 +1,3 @@
-Imports soldarel
-
 Public Class IsolLeggeTests
 
     <Fact>
