@@ -46,19 +46,15 @@ Module Calcoli
     Public Function SpTempSupTubi(ByVal D As Single, ByVal Ta As Single, ByVal Tsup As Single, ByVal Tf As Single, ByVal lam As Single, ByVal he As Single) As Single
         Dim k As Double = (Tsup - Ta) / (Tf - Ta)
         If k >= 1 Then Return 0
+        ' Share (Tsurface - Ta) / (Tf - Ta) at thickness s, falling as s grows.
+        Dim rap = Function(s As Single) (TempSupTubi(Tf, Ta, Single.PositiveInfinity, he, lam, D, s) - Ta) / (Tf - Ta)
         Dim lo As Double = 0, hi As Double = 1000
-        If Not k > 0 Or RapTubi(D, hi, lam, he) > k Then Return Single.PositiveInfinity
+        If Not k > 0 Or rap(hi) > k Then Return Single.PositiveInfinity
         For i = 1 To 60
             Dim s As Double = (lo + hi) / 2
-            If RapTubi(D, s, lam, he) > k Then lo = s Else hi = s
+            If rap(s) > k Then lo = s Else hi = s
         Next
         Return (lo + hi) / 2
-    End Function
-
-    'Frazione (Tsup - Ta) / (Tf - Ta) con film interno trascurabile
-    Private Function RapTubi(ByVal D As Single, ByVal s As Double, ByVal lam As Single, ByVal he As Single) As Double
-        Dim r2 As Double = (D / 2 + s) / 1000
-        Return 1 / (1 + he * r2 * Math.Log(r2 * 2000 / D) / lam)
     End Function
 
     ''' <summary>
