@@ -89,6 +89,7 @@ Module Utils
                 ErrorTecSpec = "Specifiche tecniche non presenti"
                 ErrorMandParams = "Inserire tutti i dati"
                 ErrorNoCust = "nessun cliente selezionato"
+                ErrorNoProj = "nessun progetto selezionato"
                 ErrorNoProd = "nessun prodotto selezionato"
             Case "en"
                 ErrorCaption = "Error"
@@ -110,6 +111,7 @@ Module Utils
                 ErrorTecSpec = "Technical Specification document not present"
                 ErrorMandParams = "Enter all data"
                 ErrorNoCust = "no customer selected"
+                ErrorNoProj = "no project selected"
                 ErrorNoProd = "no product selected"
         End Select
 

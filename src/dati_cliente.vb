@@ -15,7 +15,7 @@ Public Class dati_cliente
         ' Same rule for the project name.
         currProject = Me.TextBox2.Text
         If Me.TextBox2.Text.Equals("") Then
-            Form1.TextBox3_SelProj.Text = ErrorNoProd
+            Form1.TextBox3_SelProj.Text = ErrorNoProj
         Else
             Form1.TextBox3_SelProj.Text = Me.TextBox2.Text
         End If

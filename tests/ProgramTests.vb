@@ -67,6 +67,7 @@ Public Class ProgramTests
                    main.DatiClienteToolStripMenuItem.PerformClick()
                    Ui.OpenForm(Of dati_cliente)().Button1.PerformClick()
                    Assert.Equal("no customer selected", main.TextBox5_SelCl.Text)
+                   Assert.Equal("no project selected", main.TextBox3_SelProj.Text)
                    Assert.Equal("", Utils.currClient)
                End Sub)
     End Sub
