@@ -141,7 +141,7 @@ Public Class TempCong_tubi
                     'Volume d'acqua contenuto in 1 metro di tubo (m3)
                     Call CalcLambda(tariaf, Tfluido)
                     coef = 0.5
-                    ' The thickness is tried from 0.5 in steps of 0.5 up to 100, and the first one
+                    ' The thickness is tried from 0.5 in steps of 0.5 up to 500, and the first one
                     ' whose total time exceeds the requested time is kept.
                     Do
                         TempoC = DispTubi(999, lambda, Adduttanza, Diametro, coef, tariaf, Tfluido)
@@ -163,7 +163,7 @@ Public Class TempCong_tubi
                         ' then / spess / 3600.
                         coef = coef + 0.5
 
-                    Loop While coef <= 100
+                    Loop While coef <= 500
                     If coef <= 500 Then
                         TextBox6_Result.Text = coef
                     Else

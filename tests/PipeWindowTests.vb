@@ -66,18 +66,21 @@ Public Class PipeWindowTests
                    Ui.OpenForm(Of Form1)().TempoDiCongelamentoToolStripMenuItem1.PerformClick()
                    Dim f = Ui.OpenForm(Of TempCong_tubi)()
                    Assert.Equal("-5", f.TextBox1.Text)
-                   f.TextBox1.Text = "-10" : f.TextBox3.Text = "10" : f.TextBox4.Text = "30"
+                   f.TextBox1.Text = "-10" : f.TextBox3.Text = "15" : f.TextBox4.Text = "28"
                    f.ComboBox1.SelectedIndex = 2
                    f.CheckBox1.Checked = True
-                   f.TextBox5_Input.Text = "20"
+                   f.TextBox5_Input.Text = "158"
                    f.Button1.PerformClick()
                    Dim hours = CDbl(f.TextBox6_Result.Text)
-                   Assert.InRange(hours, 0.5, 100)
+                   Assert.InRange(hours, 20, 20.1)
 
+                   ' A time past 100 mm of insulation, and one that 500 mm does not reach.
                    f.CheckBox2.Checked = True
                    f.TextBox5_Input.Text = (hours - 0.01).ToString()
                    f.Button1.PerformClick()
-                   Assert.Equal("20", f.TextBox6_Result.Text)
+                   Assert.Equal("158", f.TextBox6_Result.Text)
+                   f.TextBox5_Input.Text = "40"
+                   Assert.Equal({"Thickness out of range"}, Ui.Messages(Sub() f.Button1.PerformClick()))
                End Sub)
     End Sub
 End Class
