@@ -8,7 +8,7 @@ Public Class AntiCond_sup
 
     Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         On Error Resume Next
-        Dim temp_tmp As Single
+        Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox1.Text)
         If ValidateData(temp_tmp, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
             TextBox1.Text = temp_tmp
@@ -30,7 +30,7 @@ Public Class AntiCond_sup
 
     Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Dim temp_tmp As Single
+        Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox3.Text)
         If ValidateData(temp_tmp, MinTempFl, MaxTempFl, ErrorTempFl) Then
             TextBox3.Text = temp_tmp
@@ -66,8 +66,8 @@ Public Class AntiCond_sup
             Taria = CSng(TextBox1.Text)
             Umidita = CSng(TextBox2.Text)
             Tfluido = CSng(TextBox3.Text)
-            Adduttanza = Val(ComboBox1.Text)
-            AdduttanzaInt = Val(ComboBox2.Text)
+            Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
+            AdduttanzaInt = Val(ComboBox2.Text.Replace(",", "."))
 
             Dim rugiada As Single = TempRugiada(Umidita, Taria)
             TextBox5.Text = String.Format("{0:N2}", rugiada)
@@ -82,6 +82,7 @@ Public Class AntiCond_sup
             If temp_tmp <= 500 Then
                 TextBox6.Text = CStr(temp_tmp)
             Else
+                TextBox6.Text = ""
                 MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
             End If
         End If

@@ -7,10 +7,10 @@ Public Class AntiCond_tubi
     End Sub
 
     Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
-        ' Should CSng fail on text that is not a number, temp_tmp stays at 0 and that 0 is what
-        ' gets checked.
+        ' Should CSng fail on text that is not a number, temp_tmp stays NaN, which no range
+        ' accepts, so the message shows and the box is emptied.
         On Error Resume Next
-        Dim temp_tmp As Single
+        Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox1.Text)
         If ValidateData(temp_tmp, -10, 70, ErrorTempAmb) Then
             ' Writing the parsed value back tidies the text, so "21.50" becomes "21.5".
@@ -33,8 +33,7 @@ Public Class AntiCond_tubi
 
     Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Taria = Tfluido
-        Dim temp_tmp As Single
+        Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox3.Text)
         If ValidateData(temp_tmp, -200, 200, ErrorTempFl) Then
             TextBox3.Text = temp_tmp
@@ -45,7 +44,6 @@ Public Class AntiCond_tubi
 
     Protected Sub TextBox4_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.Leave
         On Error Resume Next
-        Taria = Diametro
         Dim temp_tmp As Single
         temp_tmp = CSng(TextBox4.Text)
         If ValidateData(temp_tmp, 0, 500, ErrorDiam) Then
@@ -77,7 +75,7 @@ Public Class AntiCond_tubi
             Umidita = CSng(TextBox2.Text)
             Tfluido = CSng(TextBox3.Text)
             Diametro = CSng(TextBox4.Text)
-            Adduttanza = Val(ComboBox1.Text)
+            Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
 
             TextBox5.Text = TempRugiada(Umidita, Taria)
 
@@ -90,11 +88,12 @@ Public Class AntiCond_tubi
             Dim temp_tmp As Single
             temp_tmp = SpanticonTubi(Diametro, Taria, Umidita, Tfluido, lambda, Adduttanza)
 
-            ' A result over 500 shows a message instead, and TextBox6 keeps whatever it showed
-            ' before.
+            ' A result over 500 shows a message instead, and TextBox6 is emptied so that no
+            ' earlier result stands beside these inputs.
             If temp_tmp <= 500 Then
                 TextBox6.Text = CStr(temp_tmp)
             Else
+                TextBox6.Text = ""
                 MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
             End If
         End If

@@ -14,12 +14,13 @@ Public Class PerdPot_sup
     '''<remarks>Subroutine = metodo di generalizzazione</remarks>
     Protected Sub TextBox1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
 
-        ' A failed conversion skips to the next statement, leaving tariaup at its default 0, and
-        ' that 0 is what gets validated. The other handlers behave the same way.
+        ' A failed conversion skips to the next statement, leaving tariaup at NaN, which no range
+        ' accepts. The other handlers behave the same way.
         On Error Resume Next
 
 
-        Dim tariaup As Single = CType(TextBox1.Text, Single)
+        Dim tariaup As Single = Single.NaN
+        tariaup = CType(TextBox1.Text, Single)
         If ValidateData(tariaup, -10, 70, ErrorTempAmb) Then
             TextBox1.Text = tariaup
         Else
@@ -35,7 +36,8 @@ Public Class PerdPot_sup
         On Error Resume Next
 
 
-        Dim tfluid As Single = CType(TextBox3.Text, Single)
+        Dim tfluid As Single = Single.NaN
+        tfluid = CType(TextBox3.Text, Single)
         If ValidateData(tfluid, -200, 200, ErrorTempFl) Then
             TextBox3.Text = tfluid
         Else
@@ -99,13 +101,15 @@ Public Class PerdPot_sup
 
 
         If TextBox2.Text <> "" Then
-            Dim nl As Single = CType(TextBox2.Text, Single)
+            Dim nl As Single = Single.NaN
+            nl = CType(TextBox2.Text, Single)
             ' The accepted range is 0 up to, but not including, 500. Unlike the other fields, a
-            ' rejected area stays in the box after the message.
+            ' rejected area goes back to 1 after the message, as an empty one does.
             If nl >= 0 And nl < 500 Then
                 TextBox2.Text = nl
             Else
                 MessageBox.Show(ErrorArea, ErrorCaption, MessageBoxButtons.OK)
+                TextBox2.Text = 1
             End If
         Else
             ' An empty area is reset to 1, which is why the mandatory check below leaves this box
@@ -126,8 +130,8 @@ Public Class PerdPot_sup
             ' what the next load shows.
             Taria = CType(TextBox1.Text, Single)
             Tfluido = CType(TextBox3.Text, Single)
-            Adduttanza = CType(Val(ComboBox1.Text), Single)
-            AdduttanzaInt = CType(Val(ComboBox2.Text), Single)
+            Adduttanza = CType(Val(ComboBox1.Text.Replace(",", ".")), Single)
+            AdduttanzaInt = CType(Val(ComboBox2.Text.Replace(",", ".")), Single)
             ' This runs with the same temperatures before lambda is read below.
             CalcLambda(Taria, Tfluido)
 

@@ -12,9 +12,9 @@ Public Class PerdPot_tubi
 
     Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         ' With On Error Resume Next, non-numeric text makes the assignment fail, so localtemp
-        ' keeps 0 and 0 is what gets validated.
+        ' keeps NaN, which no range accepts.
         On Error Resume Next
-        Dim localtemp As Single
+        Dim localtemp As Single = Single.NaN
         localtemp = TextBox1.Text
         If ValidateData(localtemp, -10, 70, ErrorTempAmb) Then
             TextBox1.Text = localtemp
@@ -26,8 +26,7 @@ Public Class PerdPot_tubi
 
     Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Taria = Tfluido
-        Dim tempfl As Single
+        Dim tempfl As Single = Single.NaN
         tempfl = TextBox3.Text
         If ValidateData(tempfl, -200, 200, ErrorTempFl) Then
             TextBox3.Text = tempfl
@@ -83,14 +82,15 @@ Public Class PerdPot_tubi
 
         If TextBox2.Text <> "" Then
 
-            Dim locale As Single
+            Dim locale As Single = Single.NaN
             locale = TextBox2.Text
-            ' The length must be at least 0 and less than 500. A value out of range stays in the
-            ' box and only a message is shown.
+            ' The length must be at least 0 and less than 500. A value out of range shows a
+            ' message and the box goes back to 1, as when it is emptied.
             If locale >= 0 And locale < 500 Then
                 TextBox2.Text = locale
             Else
                 MessageBox.Show(ErrorLen, ErrorCaption, MessageBoxButtons.OK)
+                TextBox2.Text = 1
             End If
         Else
             TextBox2.Text = 1
@@ -110,7 +110,7 @@ Public Class PerdPot_tubi
         Taria = TextBox1.Text
         Tfluido = TextBox3.Text
         Diametro = TextBox4.Text
-        Adduttanza = Val(ComboBox1.Text)
+        Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
         Dim spess As Single = TextBox6.Text
 
         ' CalcLambda gets the temperatures just read from the boxes, and it runs before DispTubi

@@ -21,7 +21,8 @@ Public Class TempCong_tubi
 
     Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Dim value As Single = TextBox3.Text
+        Dim value As Single = Single.NaN
+        value = TextBox3.Text
         ' The fluid temperature may lie between -200 and 200.
         If Utils.ValidateData(value, -200.0, 200.0, Utils.ErrorTempFl) Then
             TextBox3.Text = value
@@ -96,7 +97,7 @@ Public Class TempCong_tubi
 
             Case Utils.CalcType.CT_Tempo
                 ' Only the culture names "it-IT" and "en" change this label; any other culture
-                ' keeps the designer text.
+                ' keeps the label's last text.
                 If Threading.Thread.CurrentThread.CurrentCulture.Name = "it-IT" Then
                     Label7_Input.Text = "Spessore minimo isolante (mm)"
                 ElseIf Threading.Thread.CurrentThread.CurrentCulture.Name = "en" Then
@@ -123,9 +124,9 @@ Public Class TempCong_tubi
     Protected Sub CalcSpessIsol()
         'VALUTARE LO SPESSORE MINIMO DI MATERIALE ISOLANTE O LA DURATA NECESSARIA DI SOSTA PER IL BLOCCAGGIO
         Dim spess, TempoC, Tempo, coef As Single
-        ' The requested time must be above 0 and below 120 hours. The other four fields must be
-        ' non-empty.
-        If TextBox5_Input.Text <> "" Then
+        ' The requested time must be a number above 0 and below 120 hours. The other four fields
+        ' must be non-empty.
+        If IsNumeric(TextBox5_Input.Text) Then
             Tempo = TextBox5_Input.Text
             If Tempo > 0 And Tempo < 120 Then
                 TextBox5_Input.Text = Tempo
@@ -133,7 +134,7 @@ Public Class TempCong_tubi
                     tariaf = TextBox1.Text
                     Tfluido = TextBox3.Text
                     Diametro = TextBox4.Text
-                    Adduttanza = Val(ComboBox1.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
                     Dim Spessore2 As Single
                     ' Water volume per metre of pipe: a 20 mm pipe gives 0.01^2 * 3.1415 =
                     ' 0.000314 m3, about 0.314 kg.
@@ -167,6 +168,7 @@ Public Class TempCong_tubi
                     If coef <= 500 Then
                         TextBox6_Result.Text = coef
                     Else
+                        TextBox6_Result.Text = ""
                         MessageBox.Show(Utils.ErrorSpess, Utils.ErrorCaption, MessageBoxButtons.OK)
                     End If
                 Else
@@ -183,7 +185,7 @@ Public Class TempCong_tubi
     Protected Sub CalcTempo()
         'VALUTARE LO SPESSORE MINIMO DI MATERIALE ISOLANTE O LA DURATA NECESSARIA DI SOSTA PER IL BLOCCAGGIO
         Dim spess, TempoC, Spessore, Temp As Single
-        If TextBox5_Input.Text <> "" Then
+        If IsNumeric(TextBox5_Input.Text) Then
             Spessore = TextBox5_Input.Text
             ' The thickness must be above 0 and below 500 mm.
             If Spessore > 0 And Spessore < 500 Then
@@ -192,7 +194,7 @@ Public Class TempCong_tubi
                     tariaf = TextBox1.Text
                     Tfluido = TextBox3.Text
                     Diametro = TextBox4.Text
-                    Adduttanza = Val(ComboBox1.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
                     ' CalcLambda runs with the current temperatures before lambda is passed to
                     ' DispTubi.
                     Call CalcLambda(tariaf, Tfluido)

@@ -10,11 +10,12 @@ Public Class TempSup_tubi
     End Sub
 
     Protected Sub TextBox1_Leave(sender As Object, e As System.EventArgs) Handles TextBox1.Leave
-        ' If the text is not numeric, tmp stays 0 and that 0 is what ValidateData checks.
+        ' If the text is not numeric, tmp stays NaN, which ValidateData rejects.
         On Error Resume Next
         ' An empty field is left empty without validation.
         If TextBox1.Text <> "" Then
-            Dim tmp As Single = CSng(TextBox1.Text)
+            Dim tmp As Single = Single.NaN
+            tmp = CSng(TextBox1.Text)
 
             If ValidateData(tmp, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
                 ' Writing tmp back turns the entry into the Single's current-culture text, e.g.
@@ -28,7 +29,8 @@ Public Class TempSup_tubi
 
     Protected Sub TextBox3_Leave(sender As Object, e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Dim tmp As Single = CSng(TextBox3.Text)
+        Dim tmp As Single = Single.NaN
+        tmp = CSng(TextBox3.Text)
 
         If ValidateData(tmp, MinTempFl, MaxTempFl, ErrorTempFl) Then
             TextBox3.Text = tmp
@@ -137,7 +139,7 @@ Public Class TempSup_tubi
         Dim spessIsol As Single
         Dim tempsup As Single
 
-        If TextBox5_Input.Text <> "" Then
+        If IsNumeric(TextBox5_Input.Text) Then
             tempsup = TextBox5_Input.Text
             ' Surface temperature is accepted only within -200 to 200 °C.
             If ValidateData(tempsup, -200.0F, 200.0F, ErrorTempSup) Then
@@ -148,7 +150,7 @@ Public Class TempSup_tubi
                     Taria = TextBox1.Text
                     Tfluido = TextBox3.Text
                     Diametro = TextBox4.Text
-                    Adduttanza = Val(ComboBox1.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
                     ' CalcLambda must run after Taria and Tfluido are set, because the next line
                     ' reads the lambda it produces.
                     CalcLambda(Taria, Tfluido)
@@ -158,6 +160,7 @@ Public Class TempSup_tubi
                     If spessIsol <= 500.0F Then
                         TextBox6_Result.Text = spessIsol
                     Else
+                        TextBox6_Result.Text = ""
                         MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
                     End If
                 Else
@@ -172,7 +175,7 @@ Public Class TempSup_tubi
     Protected Sub CalcTempSuper()
         Dim spess As Single
 
-        If TextBox5_Input.Text <> "" Then
+        If IsNumeric(TextBox5_Input.Text) Then
             spess = TextBox5_Input.Text
             If ValidateData(spess, 0.0F, 500.0F, ErrorSpess) Then
                 TextBox5_Input.Text = spess
@@ -180,7 +183,7 @@ Public Class TempSup_tubi
                     Taria = TextBox1.Text
                     Tfluido = TextBox3.Text
                     Diametro = TextBox4.Text
-                    Adduttanza = Val(ComboBox1.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
                     CalcLambda(Taria, Tfluido)
 
                     ' The 999 argument is passed as is. The result is written as text, parsed back

@@ -151,7 +151,10 @@ Module Utils
 
     Public Sub PrintHeader(ByVal e As PrintPageEventArgs)
 
-        e.Graphics.DrawImage(My.Resources.soldarel_logo_, tabLeft, 50)
+        ' Each read of the resource makes a new bitmap, so it is released once drawn.
+        Using logo As Image = My.Resources.soldarel_logo_
+            e.Graphics.DrawImage(logo, tabLeft, 50)
+        End Using
 
         Dim tvert As Integer
 

@@ -13,7 +13,7 @@ Public Class TempSup_sup
 
     Protected Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         On Error Resume Next
-        Dim temp As Single
+        Dim temp As Single = Single.NaN
         temp = CSng(TextBox1.Text)
         If ValidateData(temp, -10, 70, ErrorTempAmb) = True Then
             TextBox1.Text = temp
@@ -24,7 +24,7 @@ Public Class TempSup_sup
 
     Protected Sub TextBox3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Leave
         On Error Resume Next
-        Dim temp As Single
+        Dim temp As Single = Single.NaN
         temp = CSng(TextBox3.Text)
         If ValidateData(temp, -200, 200, ErrorTempFl) = True Then
             TextBox3.Text = temp
@@ -125,9 +125,8 @@ Public Class TempSup_sup
         Dim temp As Single
         Dim res As Single
 
-        If TextBox5_Input.Text <> "" Then 'If textbox5 is not empty
-            ' Implicit string to Single conversion; this method has no error handler, so
-            ' non-numeric text raises an exception here.
+        If IsNumeric(TextBox5_Input.Text) Then 'If textbox5 holds a number
+            ' Implicit string to Single conversion; text that is not a number never reaches it.
             temp = TextBox5_Input.Text
             If ValidateData(temp, -200, 200, ErrorTempSup) = True Then
                 TextBox5_Input.Text = temp
@@ -136,19 +135,20 @@ Public Class TempSup_sup
                     ' finished calculation carries them to the next opening.
                     Taria = TextBox1.Text
                     Tfluido = TextBox3.Text
-                    Adduttanza = Val(ComboBox1.Text)
-                    AdduttanzaInt = Val(ComboBox2.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
+                    AdduttanzaInt = Val(ComboBox2.Text.Replace(",", "."))
 
                     CalcLambda(Taria, Tfluido)
                     ' Argument order differs from TempSup: here the wanted surface temperature
                     ' comes last, after both temperatures.
                     res = SpTempSup(AdduttanzaInt, Adduttanza, lambda, Tfluido, Taria, temp)
 
-                    ' Above 500 mm the result box is not updated and keeps whatever it held
-                    ' before.
+                    ' Above 500 mm the result box is emptied, so no earlier result stands beside
+                    ' these inputs.
                     If res <= 500 Then 'otherwise the result is not meaningful
                         TextBox6_Result.Text = res
                     Else
+                        TextBox6_Result.Text = ""
                         MessageBox.Show(ErrorSpess, ErrorCaption, MessageBoxButtons.OK)
                     End If
                 Else
@@ -163,7 +163,7 @@ Public Class TempSup_sup
     Protected Sub CalcTempSuper()
         Dim temp As Single
 
-        If TextBox5_Input.Text <> "" Then 'If textbox5 is not empty
+        If IsNumeric(TextBox5_Input.Text) Then 'If textbox5 holds a number
             temp = TextBox5_Input.Text
             ' Thickness must be strictly between 0 and 500, the same 500 limit CalcSpessIsol puts
             ' on its result.
@@ -172,8 +172,8 @@ Public Class TempSup_sup
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And ComboBox1.Text <> "" And ComboBox2.Text <> "" Then
                     Taria = TextBox1.Text
                     Tfluido = TextBox3.Text
-                    Adduttanza = Val(ComboBox1.Text)
-                    AdduttanzaInt = Val(ComboBox2.Text)
+                    Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
+                    AdduttanzaInt = Val(ComboBox2.Text.Replace(",", "."))
 
                     CalcLambda(Taria, Tfluido)
                     TextBox6_Result.Text = TempSup(AdduttanzaInt, Adduttanza, lambda, temp, Tfluido, Taria)

@@ -19,6 +19,36 @@ Public Class FlatWindowTests
                    f.TextBox5_Input.Text = surface.ToString()
                    f.Button1.PerformClick()
                    Assert.Equal(30, CDbl(f.TextBox6_Result.Text), 0.1)
+
+                   ' Text that is not a number: the input asks for one in either mode, and the
+                   ' temperature boxes refuse it.
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Surface Temperature"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+                   f.CheckBox1.Checked = True
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Insulation Thickness"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+                   f.TextBox1.Text = "abc" : f.TextBox3.Text = "abc"
+                   f.TextBox1.Focus()
+                   Assert.Equal({"Ambient Temperature out of range"}, Ui.Messages(Sub() f.TextBox3.Focus()))
+                   Assert.Equal({"Fluid Temperature out of range"}, Ui.Messages(Sub() f.TextBox1.Focus()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypedCoefficientKeepsItsDecimalCommaInItalian()
+        Ui.Run(Sub()
+                   Ui.OpenForm(Of Form1)().ItalianoToolStripMenuItem.PerformClick()
+                   Ui.OpenForm(Of Form1)().TemperaturaSuperficialeToolStripMenuItem1.PerformClick()
+                   Dim f = Ui.OpenForm(Of TempSup_sup)()
+                   f.TextBox1.Text = "20" : f.TextBox3.Text = "80" : f.ComboBox2.Text = "25"
+                   f.CheckBox1.Checked = True
+                   f.TextBox5_Input.Text = "30"
+                   f.ComboBox1.Text = "7.5"
+                   f.Button1.PerformClick()
+                   Dim withDot = f.TextBox6_Result.Text
+                   f.ComboBox1.Text = "7,5"
+                   f.Button1.PerformClick()
+                   Assert.Equal(withDot, f.TextBox6_Result.Text)
                End Sub)
     End Sub
 
@@ -36,6 +66,10 @@ Public Class FlatWindowTests
                    Dim perSquareMetre = CDbl(f.TextBox5.Text)
                    Assert.InRange(perSquareMetre, 50, 90)
                    Assert.Equal(4 * perSquareMetre, CDbl(f.TextBox7.Text), 0.02)
+
+                   f.TextBox1.Text = "abc"
+                   f.TextBox1.Focus()
+                   Assert.Equal({"Ambient Temperature out of range"}, Ui.Messages(Sub() f.TextBox3.Focus()))
                End Sub)
     End Sub
 

@@ -16,6 +16,15 @@ Public Class PipeWindowTests
 
                    f.TextBox4.Text = ""
                    Assert.Equal({"Enter all data"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+
+                   ' Leaving the fluid and diameter boxes keeps the stored air temperature; text
+                   ' that is not a number is refused, not taken as 0.
+                   f.TextBox4.Text = "30"
+                   f.TextBox3.Focus() : f.TextBox4.Focus() : f.TextBox1.Focus()
+                   Assert.Equal(25.0F, Taria)
+                   f.TextBox1.Text = "abc"
+                   Assert.Equal({"Ambient Temperature out of range"}, Ui.Messages(Sub() f.TextBox2.Focus()))
+                   Assert.Equal("", f.TextBox1.Text)
                End Sub)
     End Sub
 
@@ -41,6 +50,13 @@ Public Class PipeWindowTests
                    f.TextBox5_Input.Text = surface.ToString()
                    f.Button1.PerformClick()
                    Assert.Equal(30, CDbl(f.TextBox6_Result.Text), 0.1)
+
+                   ' An input that is not a number asks for one in either mode.
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Surface Temperature"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+                   f.CheckBox1.Checked = True
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Insulation Thickness"}, Ui.Messages(Sub() f.Button1.PerformClick()))
                End Sub)
     End Sub
 
@@ -57,6 +73,10 @@ Public Class PipeWindowTests
                    Dim perMetre = CDbl(f.TextBox5.Text)
                    Assert.InRange(perMetre, 5, 50)
                    Assert.Equal(2.5 * perMetre, CDbl(f.TextBox7.Text), 0.02)
+
+                   ' Leaving the fluid box keeps the stored air temperature.
+                   f.TextBox3.Focus() : f.TextBox4.Focus()
+                   Assert.Equal(20.0F, Taria)
                End Sub)
     End Sub
 
@@ -81,6 +101,17 @@ Public Class PipeWindowTests
                    Assert.Equal("158", f.TextBox6_Result.Text)
                    f.TextBox5_Input.Text = "40"
                    Assert.Equal({"Thickness out of range"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+
+                   ' Text that is not a number: the input asks for one in either mode, and the
+                   ' fluid box refuses it.
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Time"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+                   f.CheckBox1.Checked = True
+                   f.TextBox5_Input.Text = "abc"
+                   Assert.Equal({"Enter Insulation Thickness"}, Ui.Messages(Sub() f.Button1.PerformClick()))
+                   f.TextBox3.Text = "abc"
+                   f.TextBox3.Focus()
+                   Assert.Equal({"Fluid Temperature out of range"}, Ui.Messages(Sub() f.TextBox4.Focus()))
                End Sub)
     End Sub
 End Class
