@@ -254,22 +254,22 @@ Public Class TempCong_tubi
         Utils.PrintHeader(e)
 
         ' Print Body
-        e.Graphics.DrawString(Me.Text, Utils.ReportLabelFont, Brushes.Black, 100, 250 + 100)
+        e.Graphics.DrawString(Me.Text, Utils.ReportLabelFont, Brushes.Black, Utils.tabLeft, Utils.startBody)
 
-        e.Graphics.DrawString(Me.Label2.Text, Utils.ReportDataFont, Brushes.Black, 100, 390)
-        e.Graphics.DrawString(Me.TextBox1.Text, Utils.ReportDataFont, Brushes.Black, 450, 390)
-        e.Graphics.DrawString(Me.Label4.Text, Utils.ReportDataFont, Brushes.Black, 100, 410)
-        e.Graphics.DrawString(Me.TextBox3.Text, Utils.ReportDataFont, Brushes.Black, 450, 410)
-        e.Graphics.DrawString(Me.Label6.Text, Utils.ReportDataFont, Brushes.Black, 100, 430)
-        e.Graphics.DrawString(Me.ComboBox1.Text, Utils.ReportDataFont, Brushes.Black, 450, 430)
-        e.Graphics.DrawString(Me.Label5.Text, Utils.ReportDataFont, Brushes.Black, 100, 450)
-        e.Graphics.DrawString(Me.TextBox4.Text, Utils.ReportDataFont, Brushes.Black, 450, 450)
-        e.Graphics.DrawString(Me.Label7_Input.Text, Utils.ReportDataFont, Brushes.Black, 100, 470)
-        e.Graphics.DrawString(Me.TextBox5_Input.Text, Utils.ReportDataFont, Brushes.Black, 450, 470)
+        e.Graphics.DrawString(Me.Label2.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 390)
+        e.Graphics.DrawString(Me.TextBox1.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 390)
+        e.Graphics.DrawString(Me.Label4.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 410)
+        e.Graphics.DrawString(Me.TextBox3.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 410)
+        e.Graphics.DrawString(Me.Label6.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 430)
+        e.Graphics.DrawString(Me.ComboBox1.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 430)
+        e.Graphics.DrawString(Me.Label5.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 450)
+        e.Graphics.DrawString(Me.TextBox4.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 450)
+        e.Graphics.DrawString(Me.Label7_Input.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 470)
+        e.Graphics.DrawString(Me.TextBox5_Input.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 470)
 
-        e.Graphics.DrawString(Me.Label9.Text, Utils.ReportDataFont, Brushes.Black, 100, 500)
-        e.Graphics.DrawString(Me.Label8_Result.Text, Utils.ReportDataFont, Brushes.Black, 100, 520)
-        e.Graphics.DrawString(Me.TextBox6_Result.Text, Utils.ReportDataFont, Brushes.Black, 450, 520)
+        e.Graphics.DrawString(Me.Label9.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 500)
+        e.Graphics.DrawString(Me.Label8_Result.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabLeft, 520)
+        e.Graphics.DrawString(Me.TextBox6_Result.Text, Utils.ReportDataFont, Brushes.Black, Utils.tabRight, 520)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -171,30 +171,26 @@ Module Utils
         ElseIf Threading.Thread.CurrentThread.CurrentCulture.Name = "en" Then
             tempstring = String.Format("{0:yyyy.MM.dd}", DateTime.Now)
         End If
-        ' The y position is tabLeft + tvert, which is 150, so the date sits beside the logo
+        ' The y position is 100 + tvert, which is 150, so the date sits beside the logo
         ' drawn at y 50.
-        e.Graphics.DrawString(tempstring, ReportDataFont, Brushes.Black, 600, tabLeft + tvert)
+        e.Graphics.DrawString(tempstring, ReportDataFont, Brushes.Black, 600, 100 + tvert)
 
 
-        ' MaxUmid (100) is used here as the left x position, the same as tabLeft. Client,
-        ' project and product values go in the column at tabRight (450).
-        e.Graphics.DrawString(Form1.Label1.Text, ReportTitleFont, Brushes.Black, MaxUmid, 120 + tvert)
-        e.Graphics.DrawString(dati_cliente.Text, ReportLabelFont, Brushes.Black, MaxUmid, 165 + tvert)
-        e.Graphics.DrawString(Form1.TextBox4_SelCl_lbl.Text, ReportDataFont, Brushes.Black, MaxUmid, 190 + tvert)
+        ' Captions go at tabLeft; client, project and product values go in the column at tabRight.
+        e.Graphics.DrawString(Form1.Label1.Text, ReportTitleFont, Brushes.Black, tabLeft, 120 + tvert)
+        e.Graphics.DrawString(dati_cliente.Text, ReportLabelFont, Brushes.Black, tabLeft, 165 + tvert)
+        e.Graphics.DrawString(Form1.TextBox4_SelCl_lbl.Text, ReportDataFont, Brushes.Black, tabLeft, 190 + tvert)
         e.Graphics.DrawString(currClient, ReportDataFont, Brushes.Black, tabRight, 190 + tvert)
 
-        e.Graphics.DrawString(Form1.TextBox1_SelProj_lbl.Text, ReportDataFont, Brushes.Black, MaxUmid, 210 + tvert)
+        e.Graphics.DrawString(Form1.TextBox1_SelProj_lbl.Text, ReportDataFont, Brushes.Black, tabLeft, 210 + tvert)
         e.Graphics.DrawString(currProject, ReportDataFont, Brushes.Black, tabRight, 210 + tvert)
 
-        e.Graphics.DrawString(Form1.TextBox2_SelProd_lbl.Text, ReportLabelFont, Brushes.Black, MaxUmid, 240 + tvert)
+        e.Graphics.DrawString(Form1.TextBox2_SelProd_lbl.Text, ReportLabelFont, Brushes.Black, tabLeft, 240 + tvert)
         ' stampa label nome 
-        Dim temp As String
-
         ' Products.currName is read at print time, so the product current at that moment is
         ' printed, not the one current when printing started.
-        temp = Products.currName
-        e.Graphics.DrawString(temp, ReportDataFont, Brushes.Black, tabRight, 240 + tvert)
-        e.Graphics.DrawString("----------------------------------------------------------------", ReportDataFont, Brushes.Black, MaxUmid, 260 + tvert)
+        e.Graphics.DrawString(Products.currName, ReportDataFont, Brushes.Black, tabRight, 240 + tvert)
+        e.Graphics.DrawString("----------------------------------------------------------------", ReportDataFont, Brushes.Black, tabLeft, 260 + tvert)
 
 
     End Sub

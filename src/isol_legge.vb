@@ -50,13 +50,13 @@ Public Class isol_legge
         'Stampo LOGO e Intestazione
         PrintHeader(e)
         'Stampo titolo e fattori
-        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, 100, 350)
-        e.Graphics.DrawString(Me.Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
-        e.Graphics.DrawString(Me.IsolDiam.Text, ReportDataFont, Brushes.Black, 450, 390)
-        e.Graphics.DrawString(Me.Label4.Text, ReportDataFont, Brushes.Black, 100, 410)
-        e.Graphics.DrawString(Me.IsolCateg.Text, ReportDataFont, Brushes.Black, 450, 410)
-        e.Graphics.DrawString(Me.Label5.Text, ReportDataFont, Brushes.Black, 100, 430)
-        e.Graphics.DrawString(Me.IsolSpessore.Text, ReportDataFont, Brushes.Black, 450, 430)
+        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, tabLeft, startBody)
+        e.Graphics.DrawString(Me.Label2.Text, ReportDataFont, Brushes.Black, tabLeft, 390)
+        e.Graphics.DrawString(Me.IsolDiam.Text, ReportDataFont, Brushes.Black, tabRight, 390)
+        e.Graphics.DrawString(Me.Label4.Text, ReportDataFont, Brushes.Black, tabLeft, 410)
+        e.Graphics.DrawString(Me.IsolCateg.Text, ReportDataFont, Brushes.Black, tabRight, 410)
+        e.Graphics.DrawString(Me.Label5.Text, ReportDataFont, Brushes.Black, tabLeft, 430)
+        e.Graphics.DrawString(Me.IsolSpessore.Text, ReportDataFont, Brushes.Black, tabRight, 430)
     End Sub
 
     Private Sub isol_legge_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -207,21 +207,21 @@ Public Class TempSup_sup
         PrintHeader(e)
         ' The report starts at y=350 below PrintHeader, with labels at x=100 and values at x=450,
         ' one row every 20 units.
-        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, 100, 350)
-        e.Graphics.DrawString(Me.Label2.Text, ReportDataFont, Brushes.Black, 100, 390)
-        e.Graphics.DrawString(Me.TextBox1.Text, ReportDataFont, Brushes.Black, 450, 390)
-        e.Graphics.DrawString(Me.Label4.Text, ReportDataFont, Brushes.Black, 100, 410)
-        e.Graphics.DrawString(Me.TextBox3.Text, ReportDataFont, Brushes.Black, 450, 410)
-        e.Graphics.DrawString(Me.Label6.Text, ReportDataFont, Brushes.Black, 100, 430)
-        e.Graphics.DrawString(Me.ComboBox1.Text, ReportDataFont, Brushes.Black, 450, 430)
-        e.Graphics.DrawString(Me.Label5.Text, ReportDataFont, Brushes.Black, 100, 450)
-        e.Graphics.DrawString(Me.ComboBox2.Text, ReportDataFont, Brushes.Black, 450, 450)
+        e.Graphics.DrawString(Me.Text, ReportLabelFont, Brushes.Black, tabLeft, startBody)
+        e.Graphics.DrawString(Me.Label2.Text, ReportDataFont, Brushes.Black, tabLeft, 390)
+        e.Graphics.DrawString(Me.TextBox1.Text, ReportDataFont, Brushes.Black, tabRight, 390)
+        e.Graphics.DrawString(Me.Label4.Text, ReportDataFont, Brushes.Black, tabLeft, 410)
+        e.Graphics.DrawString(Me.TextBox3.Text, ReportDataFont, Brushes.Black, tabRight, 410)
+        e.Graphics.DrawString(Me.Label6.Text, ReportDataFont, Brushes.Black, tabLeft, 430)
+        e.Graphics.DrawString(Me.ComboBox1.Text, ReportDataFont, Brushes.Black, tabRight, 430)
+        e.Graphics.DrawString(Me.Label5.Text, ReportDataFont, Brushes.Black, tabLeft, 450)
+        e.Graphics.DrawString(Me.ComboBox2.Text, ReportDataFont, Brushes.Black, tabRight, 450)
         ' Prints the label's current text even when the label is hidden.
-        e.Graphics.DrawString(Me.Label7_Input.Text, ReportDataFont, Brushes.Black, 100, 470)
-        e.Graphics.DrawString(Me.TextBox5_Input.Text, ReportDataFont, Brushes.Black, 450, 470)
-        e.Graphics.DrawString(Me.Label9.Text, ReportDataFont, Brushes.Black, 100, 500)
-        e.Graphics.DrawString(Me.Label8_Result.Text, ReportDataFont, Brushes.Black, 100, 520)
-        e.Graphics.DrawString(Me.TextBox6_Result.Text, ReportDataFont, Brushes.Black, 450, 520)
+        e.Graphics.DrawString(Me.Label7_Input.Text, ReportDataFont, Brushes.Black, tabLeft, 470)
+        e.Graphics.DrawString(Me.TextBox5_Input.Text, ReportDataFont, Brushes.Black, tabRight, 470)
+        e.Graphics.DrawString(Me.Label9.Text, ReportDataFont, Brushes.Black, tabLeft, 500)
+        e.Graphics.DrawString(Me.Label8_Result.Text, ReportDataFont, Brushes.Black, tabLeft, 520)
+        e.Graphics.DrawString(Me.TextBox6_Result.Text, ReportDataFont, Brushes.Black, tabRight, 520)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
