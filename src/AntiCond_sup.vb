@@ -79,7 +79,7 @@ Public Class AntiCond_sup
             Dim temp_tmp As Single
             temp_tmp = SpTempSup(AdduttanzaInt, Adduttanza, lambda, Tfluido, Taria, Math.Max(rugiada, Tfluido))
 
-            If temp_tmp <= 500 Then
+            If temp_tmp <= MaxSpess Then
                 TextBox6.Text = CStr(temp_tmp)
             Else
                 TextBox6.Text = ""

@@ -12,7 +12,7 @@ Public Class AntiCond_tubi
         On Error Resume Next
         Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox1.Text)
-        If ValidateData(temp_tmp, -10, 70, ErrorTempAmb) Then
+        If ValidateData(temp_tmp, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
             ' Writing the parsed value back tidies the text, so "21.50" becomes "21.5".
             TextBox1.Text = temp_tmp
         Else
@@ -24,7 +24,7 @@ Public Class AntiCond_tubi
         On Error Resume Next
         Dim temp_tmp As Single
         temp_tmp = CSng(TextBox2.Text)
-        If ValidateData(temp_tmp, 0, 100, ErrorUmid) Then
+        If ValidateData(temp_tmp, MinUmid, MaxUmid, ErrorUmid) Then
             TextBox2.Text = temp_tmp
         Else
             TextBox2.Text = ""
@@ -35,7 +35,7 @@ Public Class AntiCond_tubi
         On Error Resume Next
         Dim temp_tmp As Single = Single.NaN
         temp_tmp = CSng(TextBox3.Text)
-        If ValidateData(temp_tmp, -200, 200, ErrorTempFl) Then
+        If ValidateData(temp_tmp, MinTempFl, MaxTempFl, ErrorTempFl) Then
             TextBox3.Text = temp_tmp
         Else
             TextBox3.Text = ""
@@ -46,7 +46,7 @@ Public Class AntiCond_tubi
         On Error Resume Next
         Dim temp_tmp As Single
         temp_tmp = CSng(TextBox4.Text)
-        If ValidateData(temp_tmp, 0, 500, ErrorDiam) Then
+        If ValidateData(temp_tmp, MinDiam, MaxDiam, ErrorDiam) Then
             TextBox4.Text = temp_tmp
         Else
             TextBox4.Text = ""
@@ -59,7 +59,7 @@ Public Class AntiCond_tubi
         ' Val reads only the leading number and ignores the regional format, so "12 abc" gives 12
         ' and text without a number gives 0.
         temp_tmp = Val(ComboBox1.Text)
-        If ValidateData(temp_tmp, 0, 200, ErrorAddut) Then
+        If ValidateData(temp_tmp, MinAddut, MaxAddut, ErrorAddut) Then
             ComboBox1.Text = temp_tmp
         Else
             ComboBox1.Text = ""
@@ -90,7 +90,7 @@ Public Class AntiCond_tubi
 
             ' A result over 500 shows a message instead, and TextBox6 is emptied so that no
             ' earlier result stands beside these inputs.
-            If temp_tmp <= 500 Then
+            If temp_tmp <= MaxSpess Then
                 TextBox6.Text = CStr(temp_tmp)
             Else
                 TextBox6.Text = ""

@@ -21,7 +21,7 @@ Public Class PerdPot_sup
 
         Dim tariaup As Single = Single.NaN
         tariaup = CType(TextBox1.Text, Single)
-        If ValidateData(tariaup, -10, 70, ErrorTempAmb) Then
+        If ValidateData(tariaup, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
             TextBox1.Text = tariaup
         Else
             TextBox1.Text = ""
@@ -38,7 +38,7 @@ Public Class PerdPot_sup
 
         Dim tfluid As Single = Single.NaN
         tfluid = CType(TextBox3.Text, Single)
-        If ValidateData(tfluid, -200, 200, ErrorTempFl) Then
+        If ValidateData(tfluid, MinTempFl, MaxTempFl, ErrorTempFl) Then
             TextBox3.Text = tfluid
         Else
             TextBox3.Text = ""
@@ -69,7 +69,7 @@ Public Class PerdPot_sup
         ' Val reads only the leading number of the item text and accepts only a period as the
         ' decimal point. Text with no leading number yields 0.
         Dim adut As Single = CType(Val(ComboBox1.Text), Single)
-        If ValidateData(adut, 0, 200, ErrorAddut) Then
+        If ValidateData(adut, MinAddut, MaxAddut, ErrorAddut) Then
             ComboBox1.Text = adut
         Else
             ComboBox1.Text = ""
@@ -85,7 +85,7 @@ Public Class PerdPot_sup
 
 
         Dim adutInt As Single = CType(Val(ComboBox2.Text), Single)
-        If ValidateData(adutInt, 0, 1001, ErrorAddutInt) Then
+        If ValidateData(adutInt, MinAddutInt, MaxAddutInt, ErrorAddutInt) Then
             ComboBox2.Text = adutInt
         Else
             ComboBox2.Text = ""
@@ -105,7 +105,7 @@ Public Class PerdPot_sup
             nl = CType(TextBox2.Text, Single)
             ' The accepted range is 0 up to, but not including, 500. Unlike the other fields, a
             ' rejected area goes back to 1 after the message, as an empty one does.
-            If nl >= 0 And nl < 500 Then
+            If nl >= MinArea And nl < MaxArea Then
                 TextBox2.Text = nl
             Else
                 MessageBox.Show(ErrorArea, ErrorCaption, MessageBoxButtons.OK)

@@ -16,7 +16,7 @@ Public Class PerdPot_tubi
         On Error Resume Next
         Dim localtemp As Single = Single.NaN
         localtemp = TextBox1.Text
-        If ValidateData(localtemp, -10, 70, ErrorTempAmb) Then
+        If ValidateData(localtemp, MinTempAmb, MaxTempAmb, ErrorTempAmb) Then
             TextBox1.Text = localtemp
         Else
             TextBox1.Text = ""
@@ -28,7 +28,7 @@ Public Class PerdPot_tubi
         On Error Resume Next
         Dim tempfl As Single = Single.NaN
         tempfl = TextBox3.Text
-        If ValidateData(tempfl, -200, 200, ErrorTempFl) Then
+        If ValidateData(tempfl, MinTempFl, MaxTempFl, ErrorTempFl) Then
             TextBox3.Text = tempfl
         Else
             TextBox3.Text = ""
@@ -40,7 +40,7 @@ Public Class PerdPot_tubi
         On Error Resume Next
         Dim localdiam As Single
         localdiam = TextBox4.Text
-        If ValidateData(localdiam, 0, 500, ErrorDiam) Then
+        If ValidateData(localdiam, MinDiam, MaxDiam, ErrorDiam) Then
             TextBox4.Text = localdiam
         Else
             TextBox4.Text = ""
@@ -53,7 +53,7 @@ Public Class PerdPot_tubi
         On Error Resume Next
         Dim locale As Single
         locale = TextBox6.Text
-        If ValidateData(locale, 0, 150, ErrorInputSpess) Then
+        If ValidateData(locale, MinSpessIs, MaxSpessIs, ErrorInputSpess) Then
             Dim spess As Single = locale
             TextBox6.Text = spess
         Else
@@ -68,7 +68,7 @@ Public Class PerdPot_tubi
         ' Val reads only the leading number, so any text after it is ignored, and text with no
         ' leading number gives 0.
         localaddu = Val(ComboBox1.Text)
-        If ValidateData(localaddu, 0, 200, ErrorAddut) Then
+        If ValidateData(localaddu, MinAddut, MaxAddut, ErrorAddut) Then
             Adduttanza = localaddu
             ComboBox1.Text = Adduttanza
         Else
@@ -86,7 +86,7 @@ Public Class PerdPot_tubi
             locale = TextBox2.Text
             ' The length must be at least 0 and less than 500. A value out of range shows a
             ' message and the box goes back to 1, as when it is emptied.
-            If locale >= 0 And locale < 500 Then
+            If locale >= MinLen And locale < MaxLen Then
                 TextBox2.Text = locale
             Else
                 MessageBox.Show(ErrorLen, ErrorCaption, MessageBoxButtons.OK)

@@ -12,7 +12,7 @@ Public Class TempCong_tubi
         ' Leaving the box parses the text and writes the parsed value back, so the box shows the
         ' number that will be used. Air must be at or below 0 to be accepted.
         Dim value As Single = TextBox1.Text
-        If Utils.ValidateData(value, -100.0, 0.0, Utils.ErrorTempAmb) Then
+        If Utils.ValidateData(value, Utils.MinTempAmbCong, Utils.MaxTempAmbCong, Utils.ErrorTempAmb) Then
             TextBox1.Text = value
         Else
             TextBox1.Text = ""
@@ -24,7 +24,7 @@ Public Class TempCong_tubi
         Dim value As Single = Single.NaN
         value = TextBox3.Text
         ' The fluid temperature may lie between -200 and 200.
-        If Utils.ValidateData(value, -200.0, 200.0, Utils.ErrorTempFl) Then
+        If Utils.ValidateData(value, Utils.MinTempFl, Utils.MaxTempFl, Utils.ErrorTempFl) Then
             TextBox3.Text = value
         Else
             TextBox3.Text = ""
@@ -35,7 +35,7 @@ Public Class TempCong_tubi
         On Error Resume Next
         Dim value As Single = TextBox4.Text
         ' The diameter is in millimetres, from 0 to 500.
-        If Utils.ValidateData(value, 0.0, 500.0, Utils.ErrorDiam) Then
+        If Utils.ValidateData(value, Utils.MinDiam, Utils.MaxDiam, Utils.ErrorDiam) Then
             TextBox4.Text = value
         Else
             TextBox4.Text = ""
@@ -48,7 +48,7 @@ Public Class TempCong_tubi
         ' Val reads only the leading number of the text, with a dot as decimal separator, so
         ' trailing units in an item do not block parsing.
         Dim value As Single = Val(ComboBox1.Text)
-        If Utils.ValidateData(value, 0.0, 200.0, Utils.ErrorAddut) Then
+        If Utils.ValidateData(value, Utils.MinAddut, Utils.MaxAddut, Utils.ErrorAddut) Then
             ComboBox1.Text = value
         Else
             ComboBox1.Text = ""
@@ -128,7 +128,7 @@ Public Class TempCong_tubi
         ' must be non-empty.
         If IsNumeric(TextBox5_Input.Text) Then
             Tempo = TextBox5_Input.Text
-            If Tempo > 0 And Tempo < 120 Then
+            If Tempo > Utils.MinTempo And Tempo < Utils.MaxTempo Then
                 TextBox5_Input.Text = Tempo
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And ComboBox1.Text <> "" Then
                     tariaf = TextBox1.Text
@@ -164,8 +164,8 @@ Public Class TempCong_tubi
                         ' then / spess / 3600.
                         coef = coef + 0.5
 
-                    Loop While coef <= 500
-                    If coef <= 500 Then
+                    Loop While coef <= Utils.MaxSpess
+                    If coef <= Utils.MaxSpess Then
                         TextBox6_Result.Text = coef
                     Else
                         TextBox6_Result.Text = ""
@@ -188,7 +188,7 @@ Public Class TempCong_tubi
         If IsNumeric(TextBox5_Input.Text) Then
             Spessore = TextBox5_Input.Text
             ' The thickness must be above 0 and below 500 mm.
-            If Spessore > 0 And Spessore < 500 Then
+            If Spessore > Utils.MinSpessIs And Spessore < Utils.MaxSpess Then
                 TextBox5_Input.Text = Spessore
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And ComboBox1.Text <> "" Then
                     tariaf = TextBox1.Text

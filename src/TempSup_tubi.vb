@@ -142,7 +142,7 @@ Public Class TempSup_tubi
         If IsNumeric(TextBox5_Input.Text) Then
             tempsup = TextBox5_Input.Text
             ' Surface temperature is accepted only within -200 to 200 °C.
-            If ValidateData(tempsup, -200.0F, 200.0F, ErrorTempSup) Then
+            If ValidateData(tempsup, MinTempSup, MaxTempSup, ErrorTempSup) Then
                 TextBox5_Input.Text = tempsup
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And ComboBox1.Text <> "" Then
                     ' These shared values are what the Load handler puts back into TextBox1 and
@@ -157,7 +157,7 @@ Public Class TempSup_tubi
                     spessIsol = SpTempSupTubi(Diametro, Taria, tempsup, Tfluido, lambda, Adduttanza)
 
                     ' 500 mm is the same upper bound CalcTempSuper accepts as a thickness input.
-                    If spessIsol <= 500.0F Then
+                    If spessIsol <= MaxSpess Then
                         TextBox6_Result.Text = spessIsol
                     Else
                         TextBox6_Result.Text = ""
@@ -177,7 +177,7 @@ Public Class TempSup_tubi
 
         If IsNumeric(TextBox5_Input.Text) Then
             spess = TextBox5_Input.Text
-            If ValidateData(spess, 0.0F, 500.0F, ErrorSpess) Then
+            If ValidateData(spess, MinSpessIs, MaxSpess, ErrorSpess) Then
                 TextBox5_Input.Text = spess
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And TextBox4.Text <> "" And ComboBox1.Text <> "" Then
                     Taria = TextBox1.Text

@@ -26,7 +26,7 @@ Module Utils
     Public Const MaxDiam As Single = 500
     Public Const MinAddut As Single = 0
     Public Const MaxAddut As Single = 200
-    Public Const MinSpess As Single = 500
+    Public Const MaxSpess As Single = 500
     Public Const MinSpessIs As Single = 0
     Public Const MaxSpessIs As Single = 150
     Public Const MinAddutInt As Single = 0

@@ -15,7 +15,7 @@ Public Class TempSup_sup
         On Error Resume Next
         Dim temp As Single = Single.NaN
         temp = CSng(TextBox1.Text)
-        If ValidateData(temp, -10, 70, ErrorTempAmb) = True Then
+        If ValidateData(temp, MinTempAmb, MaxTempAmb, ErrorTempAmb) = True Then
             TextBox1.Text = temp
         Else
             TextBox1.Text = ""
@@ -26,7 +26,7 @@ Public Class TempSup_sup
         On Error Resume Next
         Dim temp As Single = Single.NaN
         temp = CSng(TextBox3.Text)
-        If ValidateData(temp, -200, 200, ErrorTempFl) = True Then
+        If ValidateData(temp, MinTempFl, MaxTempFl, ErrorTempFl) = True Then
             TextBox3.Text = temp
         Else
             TextBox3.Text = ""
@@ -38,7 +38,7 @@ Public Class TempSup_sup
         Dim temp As Single
         ' Val gives 0 for text with no leading number.
         temp = Val(ComboBox1.Text)
-        If ValidateData(temp, 0, 200, ErrorAddut) = True Then
+        If ValidateData(temp, MinAddut, MaxAddut, ErrorAddut) = True Then
             ComboBox1.Text = temp
         Else
             ComboBox1.Text = ""
@@ -50,7 +50,7 @@ Public Class TempSup_sup
         Dim temp As Single
         temp = Val(ComboBox2.Text)
         ' Bounds are exclusive on Single values: 1000.5 passes, while 0 and 1001 fail.
-        If temp > 0 And temp < 1001 Then
+        If temp > MinAddutInt And temp < MaxAddutInt Then
             ComboBox2.Text = temp
         Else
             MessageBox.Show(ErrorAddutInt, ErrorCaption, MessageBoxButtons.OK)
@@ -128,7 +128,7 @@ Public Class TempSup_sup
         If IsNumeric(TextBox5_Input.Text) Then 'If textbox5 holds a number
             ' Implicit string to Single conversion; text that is not a number never reaches it.
             temp = TextBox5_Input.Text
-            If ValidateData(temp, -200, 200, ErrorTempSup) = True Then
+            If ValidateData(temp, MinTempSup, MaxTempSup, ErrorTempSup) = True Then
                 TextBox5_Input.Text = temp
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And ComboBox1.Text <> "" And ComboBox2.Text <> "" Then
                     ' These are the same shared values Load puts back into the boxes, so a
@@ -145,7 +145,7 @@ Public Class TempSup_sup
 
                     ' Above 500 mm the result box is emptied, so no earlier result stands beside
                     ' these inputs.
-                    If res <= 500 Then 'otherwise the result is not meaningful
+                    If res <= MaxSpess Then 'otherwise the result is not meaningful
                         TextBox6_Result.Text = res
                     Else
                         TextBox6_Result.Text = ""
@@ -167,7 +167,7 @@ Public Class TempSup_sup
             temp = TextBox5_Input.Text
             ' Thickness must be strictly between 0 and 500, the same 500 limit CalcSpessIsol puts
             ' on its result.
-            If temp > 0 And temp < 500 Then
+            If temp > MinSpessIs And temp < MaxSpess Then
                 TextBox5_Input.Text = temp
                 If TextBox1.Text <> "" And TextBox3.Text <> "" And ComboBox1.Text <> "" And ComboBox2.Text <> "" Then
                     Taria = TextBox1.Text
