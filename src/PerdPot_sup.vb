@@ -1,6 +1,6 @@
 Public Class PerdPot_sup
 
-    Private Sub PerdPot_tubi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PerdPot_sup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The area defaults to 1, so the total equals the per-unit loss until another area is
         ' entered.
@@ -53,9 +53,9 @@ Public Class PerdPot_sup
         On Error Resume Next
 
 
-        Dim diamtub As Single = CType(TextBox6.Text, Single)
-        If ValidateData(diamtub, 0, 500, ErrorDiam) Then
-            TextBox6.Text = diamtub
+        Dim spess As Single = CType(TextBox6.Text, Single)
+        If ValidateData(spess, 0, 500, ErrorDiam) Then
+            TextBox6.Text = spess
         Else
             TextBox6.Text = ""
         End If
@@ -135,8 +135,8 @@ Public Class PerdPot_sup
             ' This runs with the same temperatures before lambda is read below.
             CalcLambda(Taria, Tfluido)
 
-            Dim diamtub As Single = CType(TextBox6.Text, Single)
-            TextBox5.Text = DispPiano(AdduttanzaInt, lambda, Adduttanza, diamtub, Taria, Tfluido)
+            Dim spess As Single = CType(TextBox6.Text, Single)
+            TextBox5.Text = DispPiano(AdduttanzaInt, lambda, Adduttanza, spess, Taria, Tfluido)
 
             ' The total is computed before TextBox5 is rounded, so it uses the unrounded per-unit
             ' value. For example, 12.345 × 2 gives 24.69, not 24.70.

@@ -51,11 +51,10 @@ Public Class PerdPot_tubi
     Private Sub TextBox6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.Leave
 
         On Error Resume Next
-        Dim locale As Single
-        locale = TextBox6.Text
-        If ValidateData(locale, MinSpessIs, MaxSpessIs, ErrorInputSpess) Then
-            Dim spess As Single = locale
-            TextBox6.Text = spess
+        Dim localspess As Single
+        localspess = TextBox6.Text
+        If ValidateData(localspess, MinSpessIs, MaxSpessIs, ErrorInputSpess) Then
+            TextBox6.Text = localspess
         Else
             TextBox6.Text = ""
         End If
@@ -82,12 +81,12 @@ Public Class PerdPot_tubi
 
         If TextBox2.Text <> "" Then
 
-            Dim locale As Single = Single.NaN
-            locale = TextBox2.Text
+            Dim locallen As Single = Single.NaN
+            locallen = TextBox2.Text
             ' The length must be at least 0 and less than 500. A value out of range shows a
             ' message and the box goes back to 1, as when it is emptied.
-            If locale >= MinLen And locale < MaxLen Then
-                TextBox2.Text = locale
+            If locallen >= MinLen And locallen < MaxLen Then
+                TextBox2.Text = locallen
             Else
                 MessageBox.Show(ErrorLen, ErrorCaption, MessageBoxButtons.OK)
                 TextBox2.Text = 1

@@ -2,11 +2,11 @@ Imports System.Drawing.Printing
 
 Public Class isol_legge
     ''' <summary>
-    ''' Handles IsolButton1, not Button1, despite its name. Each table holds one entry per IsolDiam
-    ''' item, 23 in all, read by SelectedIndex; adding a diameter means extending all three tables.
+    ''' Each table holds one entry per IsolDiam item, 23 in all, read by SelectedIndex; adding a
+    ''' diameter means extending all three tables.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsolButton1.Click
-        'I diametri sono espressi in mm e riferiti alla combo box IsloDiam
+    Private Sub IsolButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsolButton1.Click
+        'I diametri sono espressi in mm e riferiti alla combo box IsolDiam
         Dim diamCat1() As String = {"nd", "nd", 19, 19, 19, 19, 19, 29, 29, 29, 38.5, 38.5, 38.5, 48, 48, 48, 53, 58, 58, 58, 58, 58, 58}
         ' The arrays are String, so each number is converted to text when stored.
         Dim diamCat2() As String = {9.5, 9.5, 9.5, 9.5, 9.5, 9.5, 9.5, 14.5, 14.5, 14.5, 19.5, 19.5, 19.5, 24, 24, 24, 26.5, 29, 29, 29, 29, 29, 29}
@@ -33,7 +33,7 @@ Public Class isol_legge
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         PrintDialog1.Document = PrintDocument1
         Dim resu As DialogResult
         resu = PrintDialog1.ShowDialog
