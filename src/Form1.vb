@@ -4,8 +4,8 @@ Public Class Form1
 
     Private Sub FormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Products.initproducts()
-        Products.initProductsMenu()
+        Products.InitProducts()
+        Products.InitProductsMenu()
 
         ' Client and project are reset to empty on every load of this form.
         Utils.currClient = ""

@@ -201,9 +201,8 @@ Module Utils
     ''' by comparing CurrentCulture.Name. An unknown name makes the CultureInfo constructor
     ''' throw.
     ''' </summary>
-    Public Sub SetCulture(ByVal locale_name)
-        Dim c As New Globalization.CultureInfo(CStr(locale_name))
-        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(CStr(locale_name))
+    Public Sub SetCulture(ByVal locale_name As String)
+        Dim c As New Globalization.CultureInfo(locale_name)
         Threading.Thread.CurrentThread.CurrentUICulture = c
         Threading.Thread.CurrentThread.CurrentCulture = c
 

@@ -9,7 +9,7 @@ Public Class info
 
     Private Sub info_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Label2 keeps its designer text as prefix; version and description are appended.
-        Me.Label2.Text = Me.Label2.Text & My.Application.Info.Version.ToString & " " & My.Application.Info.Description.ToString
-        Me.Label3.Text = My.Application.Info.Copyright.ToString
+        Me.Label2.Text = Me.Label2.Text & My.Application.Info.Version.ToString & " " & My.Application.Info.Description
+        Me.Label3.Text = My.Application.Info.Copyright
     End Sub
 End Class
