@@ -123,7 +123,7 @@ Public Class TempCong_tubi
 
     Protected Sub CalcSpessIsol()
         'VALUTARE LO SPESSORE MINIMO DI MATERIALE ISOLANTE O LA DURATA NECESSARIA DI SOSTA PER IL BLOCCAGGIO
-        Dim spess, TempoC, Tempo, coef As Single
+        Dim DispCong, Disp, Tempo, Spessore As Single
         ' The requested time must be a number above 0 and below 120 hours. The other four fields
         ' must be non-empty.
         If IsNumeric(TextBox5_Input.Text) Then
@@ -135,38 +135,38 @@ Public Class TempCong_tubi
                     Tfluido = TextBox3.Text
                     Diametro = TextBox4.Text
                     Adduttanza = Val(ComboBox1.Text.Replace(",", "."))
-                    Dim Spessore2 As Single
+                    Dim VolAcqua As Single
                     ' Water volume per metre of pipe: a 20 mm pipe gives 0.01^2 * 3.1415 =
                     ' 0.000314 m3, about 0.314 kg.
-                    Spessore2 = ((Diametro / 1000) / 2) ^ 2 * 3.1415 * 1
+                    VolAcqua = ((Diametro / 1000) / 2) ^ 2 * 3.1415 * 1
                     'Volume d'acqua contenuto in 1 metro di tubo (m3)
                     Call CalcLambda(tariaf, Tfluido)
-                    coef = 0.5
+                    Spessore = 0.5
                     ' The thickness is tried from 0.5 in steps of 0.5 up to 500, and the first one
                     ' whose total time exceeds the requested time is kept.
                     Do
-                        TempoC = DispTubi(999, lambda, Adduttanza, Diametro, coef, tariaf, Tfluido)
-                        'calcola il TempoC previsto
-                        spess = DispTubi(999, lambda, Adduttanza, Diametro, coef, tariaf, 0)
+                        Disp = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, Tfluido)
+                        'calcola la dispersione prevista
+                        DispCong = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, 0)
                         'calcola lo spessore di isolante che soddisfi le condizioni
                         'R25 = 4186 J/kg°C
                         '   1 m^3 = 1000 kg
                         '   333500J per fondere 1 Kg di acqua
                         'R26 , tempo per fondere 1 metro di tubo (esternamente isolato)
                         'H27, tempo totale = somma dei due tempi precedenti
-                        If Tempo < ((TempoCad(TempoC, 4186S, 1000S, Spessore2, tariaf, Tfluido, 0) / 3600) + (Spessore2 * 1000 * 333500.0 * 0.2 / spess / 3600)) Then
+                        If Tempo < ((TempoCad(Disp, 4186S, 1000S, VolAcqua, tariaf, Tfluido, 0) / 3600) + (VolAcqua * 1000 * 333500.0 * 0.2 / DispCong / 3600)) Then
                             'se il tempo totale supera il tempo assegnato, esci dal ciclo
                             Exit Do
                         End If
 
                         ' The second term is the latent heat of a fifth of the water mass divided
-                        ' by spess, in hours. For 0.314 kg: 0.314 * 333500 * 0.2 = about 20950,
-                        ' then / spess / 3600.
-                        coef = coef + 0.5
+                        ' by DispCong, in hours. For 0.314 kg: 0.314 * 333500 * 0.2 = about 20950,
+                        ' then / DispCong / 3600.
+                        Spessore = Spessore + 0.5
 
-                    Loop While coef <= Utils.MaxSpess
-                    If coef <= Utils.MaxSpess Then
-                        TextBox6_Result.Text = coef
+                    Loop While Spessore <= Utils.MaxSpess
+                    If Spessore <= Utils.MaxSpess Then
+                        TextBox6_Result.Text = Spessore
                     Else
                         TextBox6_Result.Text = ""
                         MessageBox.Show(Utils.ErrorSpess, Utils.ErrorCaption, MessageBoxButtons.OK)
@@ -184,7 +184,7 @@ Public Class TempCong_tubi
 
     Protected Sub CalcTempo()
         'VALUTARE LO SPESSORE MINIMO DI MATERIALE ISOLANTE O LA DURATA NECESSARIA DI SOSTA PER IL BLOCCAGGIO
-        Dim spess, TempoC, Spessore, Temp As Single
+        Dim Disp, TempoC, Spessore, VolAcqua As Single
         If IsNumeric(TextBox5_Input.Text) Then
             Spessore = TextBox5_Input.Text
             ' The thickness must be above 0 and below 500 mm.
@@ -199,8 +199,8 @@ Public Class TempCong_tubi
                     ' DispTubi.
                     Call CalcLambda(tariaf, Tfluido)
                     'calcola la conducibilità del materiale isolante (in lambda)
-                    spess = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, Tfluido)
-                    Temp = ((Diametro / 1000) / 2) ^ 2 * 3.1415 * 1
+                    Disp = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, Tfluido)
+                    VolAcqua = ((Diametro / 1000) / 2) ^ 2 * 3.1415 * 1
                     'Volume d'acqua contenuto in 1 metro di tubo (m3)
                     'R25 = 4186 J/kg°C
                     '   1 m3 = 1000 kg
@@ -208,17 +208,17 @@ Public Class TempCong_tubi
                     '   1 litro circa 1 Kg
                     'R26 è il tempo per fondere 1 metro di tubo (esternamente isolato)
                     ' R27 = R26/3600 ore
-                    TempoC = TempoCad(spess, 4186S, 1000S, Temp, tariaf, Tfluido, 0)
+                    TempoC = TempoCad(Disp, 4186S, 1000S, VolAcqua, tariaf, Tfluido, 0)
                     ' TempoCad gives seconds; dividing by 3600 turns them into hours before the
                     ' freezing time is added.
                     TempoC = TempoC / 3600
                     'R28= Secondo il nostro file excel corrisponde al tempo necessario per raggiungere
                     'le temperature corrispondenti alla soglia di congelamento cui si trovano la maggior parte
                     'le condotte idriche nell'ambiente reale
-                    spess = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, 0)
+                    Disp = DispTubi(999, lambda, Adduttanza, Diametro, Spessore, tariaf, 0)
                     ' The second DispTubi call uses 0 as fluid temperature for the freezing phase,
                     ' added to the cooling time.
-                    TempoC = TempoC + Temp * 1000 * 333500.0 * 0.2 / spess / 3600
+                    TempoC = TempoC + VolAcqua * 1000 * 333500.0 * 0.2 / Disp / 3600
                     ' Two decimals with grouping, so 1234.5 shows as 1,234.50 in a culture with
                     ' comma grouping.
                     TextBox6_Result.Text = Format(TempoC, "##,##0.00")
