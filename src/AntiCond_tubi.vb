@@ -125,10 +125,7 @@ Public Class AntiCond_tubi
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         PrintDialog1.Document = PrintDocument1
-        Dim result As DialogResult
-
-        result = PrintDialog1.ShowDialog()
-        If result = Windows.Forms.DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' This prints a single page, because HasMorePages is never set.
             PrintDocument1.Print()
         End If

@@ -178,13 +178,11 @@ Public Class PerdPot_sup
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim result As DialogResult
         ' The document is attached before the dialog opens, so the chosen printer settings apply
         ' to it.
         PrintDialog1.Document = PrintDocument1
-        result = PrintDialog1.ShowDialog()
 
-        If result = Windows.Forms.DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
         End If
 

@@ -160,8 +160,7 @@ Public Class PerdPot_tubi
         ' stampa
         PrintDialog1.Document = PrintDocument1
         ' The report is printed only on OK, so Cancel prints nothing.
-        Dim answer As DialogResult = PrintDialog1.ShowDialog()
-        If answer = Windows.Forms.DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
         End If
 

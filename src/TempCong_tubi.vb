@@ -276,8 +276,7 @@ Public Class TempCong_tubi
         ' The document is attached before the dialog opens so the chosen printer settings apply to
         ' it, and printing happens only on OK.
         PrintDialog1.Document = PrintDocument1
-        Dim dlgresult As DialogResult = PrintDialog1.ShowDialog()
-        If dlgresult = DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.Print()
         End If
     End Sub

@@ -35,9 +35,7 @@ Public Class isol_legge
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         PrintDialog1.Document = PrintDocument1
-        Dim resu As DialogResult
-        resu = PrintDialog1.ShowDialog
-        If resu = Windows.Forms.DialogResult.OK Then
+        If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
         End If
     End Sub
